@@ -21,14 +21,14 @@ Public Class Form1Tests
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function
 
-    ''' <summary>Sets the month (its index in the list, -1 for none) and the year, ticks the named boxes and presses Calculate.</summary>
+    ''' <summary>Sets the month (its index in the list, -1 for none) and the year, ticks the named boxes and presses Calculate, which must open no box.</summary>
     Private Function Calculate(monthIndex As Integer, year As String, ParamArray boxes As String()) As String
         Find(Of ComboBox)("monthSelect").SelectedIndex = monthIndex
         Find(Of TextBox)("Year").Text = year
         For Each box In boxes
             Find(Of CheckBox)(box).Checked = True
         Next
-        Find(Of Button)("calculateButton").PerformClick()
+        Assert.False(ClickAndAnswer(Find(Of Button)("calculateButton"), DialogResult.OK))
         Return Find(Of TextBox)("outputText").Text
     End Function
 
