@@ -10,8 +10,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Wired to calculateButton in the designer. Every run clears the inputs afterwards, so each
-    ''' calculation needs fresh input.
+    ''' Wired to calculateButton in the designer. Every run that is not cancelled at the warning
+    ''' clears the inputs afterwards, so each calculation needs fresh input.
     ''' </summary>
     Private Sub button1_Click(sender As Object, e As EventArgs)
         Dim MyMonth As Integer
@@ -27,10 +27,12 @@ Public Class Form1
             CheckBoxNull = True
         End If
 
-        ' Processing continues after this warning whichever button is pressed. With nothing ticked
-        ' and valid input the output is empty.
+        ' Cancel stops here and keeps the inputs; after OK processing continues, and with nothing
+        ' ticked and valid input the output is empty.
         If CheckBoxNull = True Then
-            MessageBox.Show("You must select something to calculate", "Appication Warning", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
+            If MessageBox.Show("You must select something to calculate", "Appication Warning", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = DialogResult.Cancel Then
+                Exit Sub
+            End If
         End If
 
 

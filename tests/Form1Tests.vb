@@ -97,9 +97,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub NothingTickedWarnsAndGivesNoOutput()
-        Find(Of ComboBox)("monthSelect").SelectedIndex = 5
-        Find(Of TextBox)("Year").Text = "2026"
+    Public Sub NothingTickedWarnsAndCancelKeepsTheInputsWhileOKGivesNoOutput()
+        Dim output = Calculate(5, "2026", "paydayCheckbox")
+        Find(Of ComboBox)("monthSelect").SelectedIndex = 6
+        Find(Of TextBox)("Year").Text = "2027"
+        Assert.True(ClickAndAnswer(Find(Of Button)("calculateButton"), DialogResult.Cancel))
+        Assert.Equal(output, Find(Of TextBox)("outputText").Text)
+        Assert.Equal(6, Find(Of ComboBox)("monthSelect").SelectedIndex)
+        Assert.Equal("2027", Find(Of TextBox)("Year").Text)
         Assert.True(ClickAndAnswer(Find(Of Button)("calculateButton"), DialogResult.OK))
         Assert.Equal("", Find(Of TextBox)("outputText").Text)
     End Sub
