@@ -87,7 +87,7 @@ Partial Class Form1
         Me.exitButton.TabIndex = 6
         Me.exitButton.Text = "Exit"
         Me.exitButton.UseVisualStyleBackColor = True
-        AddHandler Me.exitButton.Click, AddressOf Me.button2_Click
+        AddHandler Me.exitButton.Click, AddressOf Me.exitButton_Click
         '
         'outputText
         '
@@ -137,7 +137,7 @@ Partial Class Form1
         Me.calculateButton.Text = "Calculate"
         Me.calculateButton.UseMnemonic = False
         Me.calculateButton.UseVisualStyleBackColor = True
-        AddHandler Me.calculateButton.Click, AddressOf Me.button1_Click
+        AddHandler Me.calculateButton.Click, AddressOf Me.calculateButton_Click
         '
         'outputLabel
         '

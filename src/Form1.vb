@@ -1,19 +1,16 @@
 Imports System.Drawing.Drawing2D
 Public Class Form1
-    ''' <summary>
-    ''' Wired to exitButton in the designer.
-    ''' </summary>
-    Private Sub button2_Click(sender As Object, e As EventArgs)
+    Private Sub exitButton_Click(sender As Object, e As EventArgs)
         If MessageBox.Show("Are you sure you want to exit this application?", "Close Application", MessageBoxButtons.YesNo) = DialogResult.Yes Then 'allows for a message box to popup and give the user the option of cancelling the action
             [Close]()
         End If
     End Sub
 
     ''' <summary>
-    ''' Wired to calculateButton in the designer. Every run that is not cancelled at the warning
+    ''' Every run that is not cancelled at the warning
     ''' clears the inputs afterwards, so each calculation needs fresh input.
     ''' </summary>
-    Private Sub button1_Click(sender As Object, e As EventArgs)
+    Private Sub calculateButton_Click(sender As Object, e As EventArgs)
         Dim MyMonth As Integer
         Dim MyYear As Integer
         Dim PayDayStringOutput As Boolean = Int32.TryParse(Year.Text, MyYear) 'assigns passed year value to myyear in integer format
