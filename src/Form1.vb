@@ -13,10 +13,10 @@ Public Class Form1
     Private Sub calculateButton_Click(sender As Object, e As EventArgs)
         Dim MyMonth As Integer
         Dim MyYear As Integer
-        Dim PayDayStringOutput As Boolean = Int32.TryParse(Year.Text, MyYear) 'assigns passed year value to myyear in integer format
+        Dim YearParsed As Boolean = Int32.TryParse(Year.Text, MyYear) 'assigns passed year value to myyear in integer format
         ' monthSelect is a drop-down list of "1" to "12", so this fails only when nothing is
         ' selected. A failed parse leaves 0.
-        Dim WorkingMonth As Boolean = Int32.TryParse(monthSelect.Text, MyMonth) 'assigns passed month value to mymonth in integer format
+        Dim MonthParsed As Boolean = Int32.TryParse(monthSelect.Text, MyMonth) 'assigns passed month value to mymonth in integer format
         Dim CheckBoxNull As Boolean
         If (paydayCheckbox.Checked = True OrElse firstWorkdayCheckbox.Checked = True OrElse lastWorkdayCheckbox.Checked = True) Then 'checks that at least one check box has been selected
             CheckBoxNull = False
@@ -36,7 +36,7 @@ Public Class Form1
         outputText.Text = ""
 
         ' The range test also rejects the 0 left by a failed parse.
-        If PayDayStringOutput = True AndAlso WorkingMonth = True AndAlso (MyYear > 2010 AndAlso MyYear < 2300) Then 'error checks, only allows a year of 2011-2299
+        If YearParsed = True AndAlso MonthParsed = True AndAlso (MyYear > 2010 AndAlso MyYear < 2300) Then 'error checks, only allows a year of 2011-2299
             Dim outputStr As String = ""
             If paydayCheckbox.Checked = True Then 'if the checkbox is checked call function
                 ' Results are joined in this fixed order with no separator added here.
